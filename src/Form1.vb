@@ -9,14 +9,17 @@ Public Class Form1
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles cdd.CellContentClick
         Dim dg As DataGridView = CType(sender, DataGridView)
+        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
+            Exit Sub
+        End If
         If cdd.Columns(e.ColumnIndex).Name = "jct" Then
             Process.Start("http://www.amazon.co.jp/dp/" + cdd.Rows(e.RowIndex.ToString).Cells(4).Value + "")
         End If
         If cdd.Columns(e.ColumnIndex).Name = "sl" And cdd.Rows(e.RowIndex.ToString).Cells(6).Value <> "" Then
-            If File.Exists(LiList.Lines((e.RowIndex.ToString + 1))) Then
-                Process.Start(LiList.Lines((e.RowIndex.ToString + 1)))
+            If File.Exists(LiList.Lines(cdd.Rows(e.RowIndex).Tag)) Then
+                Process.Start(LiList.Lines(cdd.Rows(e.RowIndex).Tag))
             End If
-            If Not File.Exists(LiList.Lines((e.RowIndex.ToString + 1))) Then
+            If Not File.Exists(LiList.Lines(cdd.Rows(e.RowIndex).Tag)) Then
                 MsgBox("ファイルが見つかりませんでした。")
             End If
         End If
@@ -150,12 +153,13 @@ Public Class Form1
                 Dim hei As Integer
                 Dim fs As System.IO.FileStream
                 While Not MyReader.EndOfData
-                    rp.Value = MyReader.LineNumber
+                    rp.Value = csdo
                     'フィールドを読み込む
                     currentField = MyReader.ReadFields()
                     'cellは縦(めも)
                     If currentField(0) <> "CDタイトル" Then
                         Label1.Text = "読み込んでいます... " + currentField(0)
+                        cdd.Rows(csdo - 1).Tag = csdo
                         cdd.Rows(csdo - 1).Cells(1).Value = currentField(0)
                         cdd.Rows(csdo - 1).Cells(2).Value = currentField(1)
                         cdd.Rows(csdo - 1).Cells(3).Value = currentField(3)
@@ -164,22 +168,32 @@ Public Class Form1
                             currentField(5) = System.IO.Path.GetDirectoryName(ipath) + currentField(5).Substring(1)
                         End If
                         If File.Exists(currentField(5)) And ntumb.Checked = False Then
-                            fs = New System.IO.FileStream(currentField(5), FileMode.Open)
+                            fs = New System.IO.FileStream(currentField(5), FileMode.Open, FileAccess.Read)
                             'ファイルストリーム
-                            img = System.Drawing.Image.FromStream(fs)
-                            wid = img.Width
-                            hei = img.Height
-                            If wid = hei Or (jsiz < wid And jsiz > hei) Then
-                                reimg = img.GetThumbnailImage(jsiz, Int(hei * (jsiz / wid)), AddressOf dummy, IntPtr.Zero)
-                            ElseIf CDbl(currentField(8)) > jsiz Then
-                                reimg = img.GetThumbnailImage(Int(wid * (jsiz / hei)), jsiz, AddressOf dummy, IntPtr.Zero)
-                            Else
-                                reimg = img
-                            End If
-                            fs.Close()
+                            Try
+                                img = System.Drawing.Image.FromStream(fs)
+                                wid = img.Width
+                                hei = img.Height
+                                If wid = hei Or (jsiz < wid And jsiz > hei) Then
+                                    reimg = img.GetThumbnailImage(jsiz, Int(hei * (jsiz / wid)), AddressOf dummy, IntPtr.Zero)
+                                ElseIf CDbl(currentField(8)) > jsiz Then
+                                    reimg = img.GetThumbnailImage(Int(wid * (jsiz / hei)), jsiz, AddressOf dummy, IntPtr.Zero)
+                                Else
+                                    reimg = New System.Drawing.Bitmap(img)
+                                End If
+                                img.Dispose()
+                            Catch ex As ArgumentException
+                                '画像として読めないファイルはサムネイルなし
+                                reimg = Nothing
+                            Finally
+                                fs.Close()
+                            End Try
                             cdd.Rows(csdo - 1).Cells(0).Value = reimg
                         End If
                         If currentField.Length > 9 Then
+                            If currentField.Length < 13 Then
+                                ReDim Preserve currentField(12)
+                            End If
                             cdd.Rows(csdo - 1).Cells(5).Value = currentField(11)
                             If currentField(12) <> "" And currentField(12) <> Nothing Then
                                 cdd.Rows(csdo - 1).Cells(6).Value = "開く"

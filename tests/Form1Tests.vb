@@ -13,11 +13,13 @@ Public Class Form1Tests
         Using b As New Bitmap(40, 40) : b.Save(Path.Combine(dir, "square.png")) : End Using
         Using b As New Bitmap(300, 200) : b.Save(Path.Combine(dir, "wide.png")) : End Using
         Using b As New Bitmap(100, 50) : b.Save(Path.Combine(dir, "small.png")) : End Using
+        File.WriteAllText(Path.Combine(dir, "bad.png"), "not an image")
         WriteCsv("CDタイトル,アーティスト,,発売日,ASIN,画像,,,幅,,,EAN,楽曲リスト",
                  "Title A,Artist A,,2001/01/01,B000000001,.\square.png,,,0,,,4900000000001," & Path.Combine(dir, "a.txt"),
-                 "Title B,Artist B,,2002/02/02,B000000002,.\none.png,,,0,,,4900000000002,",
+                 """Title" & vbCrLf & "B"",Artist B,,2002/02/02,B000000002,.\none.png,,,0,,,4900000000002",
                  "Title C,Artist C,,2003/03/03,B000000003,.\wide.png,,,999",
-                 "Title D,Artist D,,2004/04/04,B000000004,.\small.png,,,0")
+                 "Title D,Artist D,,2004/04/04,B000000004,.\small.png,,,0",
+                 "Title E,Artist E,,2005/05/05,B000000005,.\bad.png,,,0")
         f.Show()
     End Sub
 
@@ -53,16 +55,18 @@ Public Class Form1Tests
     <Fact>
     Public Sub OpenFillsGridFromCsv()
         Open()
-        Assert.Equal(4, f.cdd.RowCount)
+        Assert.Equal(5, f.cdd.RowCount)
         Assert.Equal({"Title A", "Artist A", "2001/01/01", "B000000001", "4900000000001", "開く"},
                      f.cdd.Rows(0).Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value))
-        Assert.Equal("Title B", f.cdd.Rows(1).Cells(1).Value)
+        Assert.Equal("Title" & vbCrLf & "B", f.cdd.Rows(1).Cells(1).Value)
+        Assert.Equal("4900000000002", f.cdd.Rows(1).Cells(5).Value)
         Assert.NotNull(Thumb(0))
         Assert.Null(Thumb(1))
+        Assert.Null(Thumb(4))
         Assert.Equal("", f.cdd.Rows(1).Cells(6).Value)
         Assert.Null(f.cdd.Rows(2).Cells(6).Value)
-        Assert.Equal({"", Path.Combine(dir, "a.txt"), "*", "*", "*"}, f.LiList.Lines)
-        Assert.Equal("合計  4件のCD情報が見つかりました。", f.Label1.Text)
+        Assert.Equal({"", Path.Combine(dir, "a.txt"), "*", "*", "*", "*"}, f.LiList.Lines)
+        Assert.Equal("合計  5件のCD情報が見つかりました。", f.Label1.Text)
         Assert.True(f.Reload.Enabled)
     End Sub
 
