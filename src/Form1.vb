@@ -7,7 +7,7 @@ Public Class Form1
     Dim c As String
     Dim ipath As String
 
-    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles cdd.CellContentClick
+    Private Sub cdd_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles cdd.CellContentClick
         Dim dg As DataGridView = CType(sender, DataGridView)
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
             Exit Sub
@@ -24,7 +24,7 @@ Public Class Form1
             End If
         End If
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal dat_source As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Me
             .Height = ToolStrip1.Height + cdd.ColumnHeadersHeight + (cdd.RowTemplate.Height + 1) * (384 / cdd.RowTemplate.Height) + SystemInformation.CaptionHeight + Int(SystemInformation.BorderSize.Height) * 2 + 5 + Label1.Height + Int(SystemInformation.Border3DSize.Height) * 2
         End With
@@ -224,7 +224,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub PxToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t128.Click
+    Private Sub t128_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t128.Click
         t256.Checked = False
         t128.Checked = True
         t64.Checked = False
@@ -285,15 +285,11 @@ Public Class Form1
     End Sub
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reload.Click
+    Private Sub Reload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reload.Click
         csvload()
         If ipath <> "" Then
             Reload.Enabled = False
         End If
-    End Sub
-
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
     End Sub
 
     Private Sub 画像を表示しないToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ntumb.Click
@@ -322,7 +318,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub サムネイルより大きな画像を拡大しないToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nost.Click
+    Private Sub nost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nost.Click
         Select Case nost.Checked
             Case True
                 nost.Checked = False
