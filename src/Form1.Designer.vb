@@ -36,7 +36,7 @@ Partial Class Form1
         Me.EAN = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.sl = New System.Windows.Forms.DataGridViewLinkColumn
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
-        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripButton
+        Me.Open = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.siz = New System.Windows.Forms.ToolStripDropDownButton
         Me.t256 = New System.Windows.Forms.ToolStripMenuItem
@@ -44,7 +44,7 @@ Partial Class Form1
         Me.t64 = New System.Windows.Forms.ToolStripMenuItem
         Me.t32 = New System.Windows.Forms.ToolStripMenuItem
         Me.t16 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.ntumb = New System.Windows.Forms.ToolStripMenuItem
         Me.nost = New System.Windows.Forms.ToolStripMenuItem
         Me.autocell = New System.Windows.Forms.ToolStripMenuItem
@@ -153,7 +153,7 @@ Partial Class Form1
         Me.ToolStrip1.AccessibleRole = System.Windows.Forms.AccessibleRole.MenuBar
         Me.ToolStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripSeparator1, Me.siz, Me.Reload})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Open, Me.ToolStripSeparator1, Me.siz, Me.Reload})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
@@ -161,13 +161,13 @@ Partial Class Form1
         Me.ToolStrip1.TabIndex = 1
         Me.ToolStrip1.Text = "ToolStrip1"
         '
-        'ToolStripLabel1
+        'Open
         '
-        Me.ToolStripLabel1.Image = Global.CSVRead.My.Resources.Resources.cd
-        Me.ToolStripLabel1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripLabel1.Text = "開く"
+        Me.Open.Image = Global.CSVRead.My.Resources.Resources.cd
+        Me.Open.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Open.Name = "Open"
+        Me.Open.Size = New System.Drawing.Size(52, 22)
+        Me.Open.Text = "開く"
         '
         'ToolStripSeparator1
         '
@@ -177,7 +177,7 @@ Partial Class Form1
         'siz
         '
         Me.siz.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.siz.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.t256, Me.t128, Me.t64, Me.t32, Me.t16, Me.ToolStripMenuItem1, Me.ntumb, Me.nost, Me.autocell})
+        Me.siz.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.t256, Me.t128, Me.t64, Me.t32, Me.t16, Me.ToolStripSeparator2, Me.ntumb, Me.nost, Me.autocell})
         Me.siz.Image = Global.CSVRead.My.Resources.Resources.jct
         Me.siz.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.siz.Name = "siz"
@@ -218,10 +218,10 @@ Partial Class Form1
         Me.t16.Size = New System.Drawing.Size(340, 22)
         Me.t16.Text = "16 x 16 px"
         '
-        'ToolStripMenuItem1
+        'ToolStripSeparator2
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(337, 6)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(337, 6)
         '
         'ntumb
         '
@@ -361,7 +361,7 @@ Partial Class Form1
     Friend WithEvents cdd As System.Windows.Forms.DataGridView
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents op As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Open As System.Windows.Forms.ToolStripButton
     Friend WithEvents pwtfd As System.Windows.Forms.Label
     Friend WithEvents pwt As System.Windows.Forms.Panel
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
@@ -376,7 +376,7 @@ Partial Class Form1
     Friend WithEvents Reload As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ntumb As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents autocell As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LiList As System.Windows.Forms.TextBox

@@ -54,7 +54,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
+    Private Sub Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open.Click
         If op.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Reload.Enabled = False
             ipath = op.FileName
