@@ -8,14 +8,13 @@ Public Class Form1
     Dim ipath As String
 
     Private Sub cdd_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles cdd.CellContentClick
-        Dim dg As DataGridView = CType(sender, DataGridView)
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
             Exit Sub
         End If
         If cdd.Columns(e.ColumnIndex).Name = "jct" Then
-            Process.Start("http://www.amazon.co.jp/dp/" + cdd.Rows(e.RowIndex.ToString).Cells(4).Value + "")
+            Process.Start("http://www.amazon.co.jp/dp/" + cdd.Rows(e.RowIndex).Cells(4).Value)
         End If
-        If cdd.Columns(e.ColumnIndex).Name = "sl" And cdd.Rows(e.RowIndex.ToString).Cells(6).Value <> "" Then
+        If cdd.Columns(e.ColumnIndex).Name = "sl" And cdd.Rows(e.RowIndex).Cells(6).Value <> "" Then
             If File.Exists(LiList.Lines(cdd.Rows(e.RowIndex).Tag)) Then
                 Process.Start(LiList.Lines(cdd.Rows(e.RowIndex).Tag))
             End If
@@ -26,7 +25,7 @@ Public Class Form1
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Me
-            .Height = ToolStrip1.Height + cdd.ColumnHeadersHeight + (cdd.RowTemplate.Height + 1) * (384 / cdd.RowTemplate.Height) + SystemInformation.CaptionHeight + Int(SystemInformation.BorderSize.Height) * 2 + 5 + Label1.Height + Int(SystemInformation.Border3DSize.Height) * 2
+            .Height = ToolStrip1.Height + cdd.ColumnHeadersHeight + (cdd.RowTemplate.Height + 1) * (384 / cdd.RowTemplate.Height) + SystemInformation.CaptionHeight + SystemInformation.BorderSize.Height * 2 + 5 + Label1.Height + SystemInformation.Border3DSize.Height * 2
         End With
         With cdd
             .Location = New Point(0, ToolStrip1.Height)
@@ -123,11 +122,10 @@ Public Class Form1
                 MyReader.TextFieldType = FileIO.FieldType.Delimited
                 MyReader.SetDelimiters(",")
                 Me.Refresh()
-                Dim currentRow As String
                 Dim crinx As Long
                 Dim addi As Long
                 While Not MyReader.EndOfData
-                    currentRow = MyReader.ReadFields()(0)
+                    MyReader.ReadFields()
                     crinx += 1
                 End While
                 'プログレスバーを表示
