@@ -73,8 +73,8 @@ Public Class Form1
             pwt.Visible = True
             'プログレスバーなどの座標セット
             pwt.Location = New Point(ClientSize.Width / 2 - pwt.Width / 2, ClientSize.Height / 2 - pwt.Height / 2)
-            Dim csdo As Long = 1
-            Dim cfr As String
+            Dim rowNumber As Long = 1
+            Dim songFileList As String
             'サムネイル表示サイズの計算
             Dim linesize As Int16
             If ntumb.Checked = True Then
@@ -122,25 +122,25 @@ Public Class Form1
                 MyReader.TextFieldType = FileIO.FieldType.Delimited
                 MyReader.SetDelimiters(",")
                 Me.Refresh()
-                Dim crinx As Long
-                Dim addi As Long
+                Dim recordCount As Long
+                Dim addedRows As Long
                 While Not MyReader.EndOfData
                     MyReader.ReadFields()
-                    crinx += 1
+                    recordCount += 1
                 End While
                 'プログレスバーを表示
-                rp.Maximum = crinx
+                rp.Maximum = recordCount
                 rp.Visible = True
                 MyReader.Close()
                 Label1.Text = "初期化しています。"
                 'CSVデータに合わせて行を生成する
-                While addi < crinx - 1
+                While addedRows < recordCount - 1
                     cdd.Rows.Add()
-                    addi += 1
+                    addedRows += 1
                 End While
             End Using
             '楽曲ファイルリストを作成するためのWhileループ
-            cfr = "" 'cfrを初期化
+            songFileList = "" 'songFileListを初期化
             Using MyReader As New FileIO.TextFieldParser(ipath, System.Text.Encoding.GetEncoding("Shift_JIS"))
                 MyReader.TextFieldType = FileIO.FieldType.Delimited
                 MyReader.SetDelimiters(",")
@@ -151,17 +151,17 @@ Public Class Form1
                 Dim hei As Integer
                 Dim fs As System.IO.FileStream
                 While Not MyReader.EndOfData
-                    rp.Value = csdo
+                    rp.Value = rowNumber
                     'フィールドを読み込む
                     currentField = MyReader.ReadFields()
                     'cellは縦(めも)
                     If currentField(0) <> "CDタイトル" Then
                         Label1.Text = "読み込んでいます... " + currentField(0)
-                        cdd.Rows(csdo - 1).Tag = csdo
-                        cdd.Rows(csdo - 1).Cells(1).Value = currentField(0)
-                        cdd.Rows(csdo - 1).Cells(2).Value = currentField(1)
-                        cdd.Rows(csdo - 1).Cells(3).Value = currentField(3)
-                        cdd.Rows(csdo - 1).Cells(4).Value = currentField(4)
+                        cdd.Rows(rowNumber - 1).Tag = rowNumber
+                        cdd.Rows(rowNumber - 1).Cells(1).Value = currentField(0)
+                        cdd.Rows(rowNumber - 1).Cells(2).Value = currentField(1)
+                        cdd.Rows(rowNumber - 1).Cells(3).Value = currentField(3)
+                        cdd.Rows(rowNumber - 1).Cells(4).Value = currentField(4)
                         If currentField(5).StartsWith(".\") Then
                             currentField(5) = System.IO.Path.GetDirectoryName(ipath) + currentField(5).Substring(1)
                         End If
@@ -186,30 +186,30 @@ Public Class Form1
                             Finally
                                 fs.Close()
                             End Try
-                            cdd.Rows(csdo - 1).Cells(0).Value = reimg
+                            cdd.Rows(rowNumber - 1).Cells(0).Value = reimg
                         End If
                         If currentField.Length > 9 Then
                             If currentField.Length < 13 Then
                                 ReDim Preserve currentField(12)
                             End If
-                            cdd.Rows(csdo - 1).Cells(5).Value = currentField(11)
+                            cdd.Rows(rowNumber - 1).Cells(5).Value = currentField(11)
                             If currentField(12) <> "" And currentField(12) <> Nothing Then
-                                cdd.Rows(csdo - 1).Cells(6).Value = "開く"
-                                cfr = cfr + vbLf + currentField(12)
+                                cdd.Rows(rowNumber - 1).Cells(6).Value = "開く"
+                                songFileList = songFileList + vbLf + currentField(12)
                             End If
                             If currentField(12) = "" And currentField(12) = Nothing Then
-                                cdd.Rows(csdo - 1).Cells(6).Value = ""
-                                cfr = cfr + vbLf + "*"
+                                cdd.Rows(rowNumber - 1).Cells(6).Value = ""
+                                songFileList = songFileList + vbLf + "*"
                             End If
                         Else
-                            cfr = cfr + vbLf + "*"
+                            songFileList = songFileList + vbLf + "*"
                         End If
-                        csdo += 1
+                        rowNumber += 1
                     End If
                     Application.DoEvents()
                     Threading.Thread.Sleep(5)
                 End While
-                LiList.Text = cfr
+                LiList.Text = songFileList
                 Label1.Text = "合計 " + Str(cdd.RowCount) + "件のCD情報が見つかりました。"
                 pwt.Visible = False
             End Using
