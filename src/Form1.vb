@@ -60,11 +60,11 @@ Public Class Form1
             Call csvload()
         End If
     End Sub
-    '
-    'csv読み込み処理
     Public Shared Function dummy() As Boolean
         Return False
     End Function
+    '
+    'csv読み込み処理
     Public Sub csvload()
         If ipath <> "" Then
             '処理中は実行できない状態をセット
